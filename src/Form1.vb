@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices
 
 Public Class Form1
     Private Declare Function FindWindow Lib "user32" Alias "FindWindowA" ( _
-  ByVal ClassName$, ByVal lpWindowName$) As Integer
+  ByVal ClassName$, <MarshalAs(UnmanagedType.LPStr)> ByVal lpWindowName$) As Integer
 
     Private Declare Function GetClassName Lib "user32" _
      Alias "GetClassNameA" (ByVal hwnd As Integer, _

@@ -1,0 +1,3 @@
+' The Blacklist window with entries of its own, kept in Whitelist.txt.
+Public Class Whitelist
+End Class
