@@ -131,6 +131,8 @@ Public Class Form1
         Blacklist.ShowInTaskbar = False
         Blacklist.Show()
         Blacklist.Visible = False 'blacklisti kapatık yap
+        Whitelist.Show()
+        Whitelist.Visible = False
         If Options.RadioButton1.Checked Then
             Me.Visible = False
         End If
@@ -243,7 +245,9 @@ Public Class Form1
     End Function
 
     Sub disable_()
-        ' While the keep list is Nothing, tmrCheck_Tick skips CloseExtraIEWindows.
+        ' Nothing is checked or closed until enable_ takes a fresh keep list.
+        Timer1.Stop()
+        tmrCheck.Stop()
         IEWindowsToKeep = Nothing
         Me.btn_enable.Visible = True
         ExitToolStripMenuItem.Enabled = True
@@ -262,7 +266,8 @@ Public Class Form1
         btn_disable.Visible = True
         StartProcessToolStripMenuItem.Enabled = True
         DisableToolStripMenuItem.Enabled = True
-        tmrCheck.Start()
+        ' As at start, Timer1 takes the keep list and turns tmrCheck on.
+        Timer1.Start()
     End Sub
     Private Sub btn_enable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_enable.Click
         enable_()
@@ -294,15 +299,17 @@ Public Class Form1
         End If
 
         ' ListBox1 is cleared and refilled by every scan, so an empty list hands control back to
-        ' Timer1 to take a fresh keep list.
+        ' Timer1 to take a fresh keep list, and the tick ends here.
         If ListBox1.Items.Count = 0 Then
             tmrCheck.Stop()
             Timer1.Start()
+            Exit Sub
         End If
         If Options.CheckBox4.Checked = True Then
             blacklist_()
         End If
         If Options.CheckBox5.Checked = True Then
+            whitelist_()
         End If
 
 
