@@ -30,7 +30,7 @@ Public Class Blacklist
         File.WriteAllLines(EntriesFile(), ListBox1.Items.Cast(Of String)())
     End Sub
 
-    ' Form1 disables itself while this window is open and hides it while it scans.
+    ' Form1 disables itself while this window is open.
     Private Sub Blacklist_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then
             Form1.Enabled = True

@@ -187,20 +187,19 @@ Public Class Form1
             ' ShellWindows also lists Explorer shell windows, so only windows whose host
             ' executable is iexplore are checked.
             If System.IO.Path.GetFileNameWithoutExtension(IE.FullName) = "iexplore" Then
-                ' An empty address ends the whole scan for this tick, so windows after it are not
-                ' checked.
+                ' A window with an empty address, such as a new tab, is skipped.
                 If IE.LocationURL = "" Then
-                    Exit Sub
+                    Continue For
                 End If
 
                 For index = 0 To Blacklist.ListBox1.Items.Count - 1
-                    ' Each entry is matched as a substring of the address. After Quit, the
-                    ' remaining entries are still compared against the same window.
+                    ' Each entry is matched as a substring of the address; the first match quits
+                    ' the window.
                     If compare_items(Blacklist.ListBox1.Items.Item(index), IE.LocationURL) Then
                         NotifyIcon2.ShowBalloonTip(500, "Easy Popup Killer", "Blocked " & IE.LocationURL, ToolTipIcon.Info)
                         IE.Quit()
+                        Exit For
                     End If
-                    Blacklist.Hide()
                 Next
             End If
 
@@ -213,15 +212,19 @@ Public Class Form1
         For Each IE In SWs
             If System.IO.Path.GetFileNameWithoutExtension(IE.FullName) = "iexplore" Then
                 If IE.LocationURL = "" Then
-                    Exit Sub
+                    Continue For
                 End If
 
+                ' A window is quit when its address holds no entry of a non-empty whitelist.
+                Dim listed As Boolean = False
                 For index = 0 To Whitelist.ListBox1.Items.Count - 1
-                    If Not compare_items(Whitelist.ListBox1.Items.Item(index), IE.LocationURL) Then
-                        IE.Quit()
+                    If compare_items(Whitelist.ListBox1.Items.Item(index), IE.LocationURL) Then
+                        listed = True
                     End If
-                    Whitelist.Hide()
                 Next
+                If Not listed And Whitelist.ListBox1.Items.Count > 0 Then
+                    IE.Quit()
+                End If
             End If
 
 

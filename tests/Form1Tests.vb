@@ -25,6 +25,10 @@ Public Class Form1Tests
                 My.Forms.Form1.Show()
                 My.Forms.Options.CheckBox4.Checked = True
                 Pump(700)
+                ' The blacklist window stays open for editing while the scans go on.
+                My.Forms.Form1.Button3.PerformClick()
+                Pump(500)
+                Assert.True(My.Forms.Blacklist.Visible)
             End Sub)
         Assert.False(IsOpen(1))
         Assert.True(IsOpen(2))
@@ -32,9 +36,10 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ASavedWhitelistClosesAWindowWhoseAddressLacksEveryEntryOnlyWhenItIsOn()
-        File.WriteAllLines(Path.Combine(Application.StartupPath, "Whitelist.txt"), {"allowed.example"})
-        OpenWindow(1, "http://allowed.example/")
+        File.WriteAllLines(Path.Combine(Application.StartupPath, "Whitelist.txt"), {"first.example", "second.example"})
+        OpenWindow(1, "http://first.example/")
         OpenWindow(2, "http://other.example/")
+        OpenWindow(3, "http://second.example/")
         AsNewStart(
             Sub()
                 My.Forms.Form1.Show()
@@ -45,6 +50,7 @@ Public Class Form1Tests
             End Sub)
         Assert.True(IsOpen(1))
         Assert.False(IsOpen(2))
+        Assert.True(IsOpen(3))
     End Sub
 
     <Fact>
