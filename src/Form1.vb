@@ -20,7 +20,7 @@ Public Class Form1
     Private Declare Function GetWindow Lib "user32" (ByVal hwnd As Integer, _
          ByVal wCmd As Int32) As Int32
 
-    Private Declare Function SendWin32Message Lib "user32" _
+    Private Declare Function SendMessage Lib "user32" _
     Alias "SendMessageA" (ByVal hwnd As Integer, _
        ByVal wMsg As Integer, ByVal wParam As Integer, _
     ByVal lParam As Integer) As Integer
@@ -104,9 +104,9 @@ Public Class Form1
                 NotifyIcon2.ShowBalloonTip(500, "Easy Popup Killer", "Automatic blocked a window", ToolTipIcon.Info)
 
 
-                SendWin32Message(WindowList(i), WM_COMMAND, &HA021, 0)
+                SendMessage(WindowList(i), WM_COMMAND, &HA021, 0)
                 ' SendMessage waits until the target window has processed the message.
-                SendWin32Message(WindowList(i), WM_CLOSE, 0, 0)
+                SendMessage(WindowList(i), WM_CLOSE, 0, 0)
 
             End If
         Next
