@@ -24,10 +24,10 @@ Partial Class Form1
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.ListBox1 = New System.Windows.Forms.ListBox
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.MinimizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.StartProcessToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.EnableToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.DisableToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.ActionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.OptionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -75,19 +75,19 @@ Partial Class Form1
         'MenuStrip1
         '
         Me.MenuStrip1.BackColor = System.Drawing.Color.Transparent
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ActionsToolStripMenuItem, Me.AboutToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ActionsToolStripMenuItem, Me.AboutToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(482, 24)
         Me.MenuStrip1.TabIndex = 6
         Me.MenuStrip1.Text = "MenuStrip1"
         '
-        'ToolStripMenuItem1
+        'FileToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MinimizeToolStripMenuItem, Me.ExitToolStripMenuItem, Me.StartProcessToolStripMenuItem, Me.ExitToolStripMenuItem1})
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(35, 20)
-        Me.ToolStripMenuItem1.Text = "File"
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MinimizeToolStripMenuItem, Me.EnableToolStripMenuItem1, Me.DisableToolStripMenuItem1, Me.ExitToolStripMenuItem1})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(35, 20)
+        Me.FileToolStripMenuItem.Text = "File"
         '
         'MinimizeToolStripMenuItem
         '
@@ -95,17 +95,17 @@ Partial Class Form1
         Me.MinimizeToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
         Me.MinimizeToolStripMenuItem.Text = "Minimize"
         '
-        'ExitToolStripMenuItem
+        'EnableToolStripMenuItem1
         '
-        Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
-        Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
-        Me.ExitToolStripMenuItem.Text = "Enable"
+        Me.EnableToolStripMenuItem1.Name = "EnableToolStripMenuItem1"
+        Me.EnableToolStripMenuItem1.Size = New System.Drawing.Size(124, 22)
+        Me.EnableToolStripMenuItem1.Text = "Enable"
         '
-        'StartProcessToolStripMenuItem
+        'DisableToolStripMenuItem1
         '
-        Me.StartProcessToolStripMenuItem.Name = "StartProcessToolStripMenuItem"
-        Me.StartProcessToolStripMenuItem.Size = New System.Drawing.Size(124, 22)
-        Me.StartProcessToolStripMenuItem.Text = "Disable"
+        Me.DisableToolStripMenuItem1.Name = "DisableToolStripMenuItem1"
+        Me.DisableToolStripMenuItem1.Size = New System.Drawing.Size(124, 22)
+        Me.DisableToolStripMenuItem1.Text = "Disable"
         '
         'ExitToolStripMenuItem1
         '
@@ -330,9 +330,9 @@ Partial Class Form1
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents StartProcessToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnableToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DisableToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ActionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

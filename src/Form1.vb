@@ -117,10 +117,10 @@ Public Class Form1
         Me.WindowState = FormWindowState.Normal
         MenuStrip1.BackColor = Color.FromArgb(150, 224, 224, 224)
         btn_enable.Visible = False
-        ExitToolStripMenuItem.Enabled = False
+        EnableToolStripMenuItem1.Enabled = False
         EnableToolStripMenuItem.Enabled = False
         btn_disable.Visible = True
-        StartProcessToolStripMenuItem.Enabled = True
+        DisableToolStripMenuItem1.Enabled = True
         DisableToolStripMenuItem.Enabled = True
         GroupBox1.BackColor = Color.Transparent
         ' The form is shown once so its controls exist and hold their values before
@@ -253,10 +253,10 @@ Public Class Form1
         tmrCheck.Stop()
         IEWindowsToKeep = Nothing
         Me.btn_enable.Visible = True
-        ExitToolStripMenuItem.Enabled = True
+        EnableToolStripMenuItem1.Enabled = True
         EnableToolStripMenuItem.Enabled = True
         btn_disable.Visible = False
-        StartProcessToolStripMenuItem.Enabled = False
+        DisableToolStripMenuItem1.Enabled = False
         DisableToolStripMenuItem.Enabled = False
     End Sub
     Private Sub btn_disable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_disable.Click
@@ -264,10 +264,10 @@ Public Class Form1
     End Sub
     Sub enable_()
         Me.btn_enable.Visible = False
-        ExitToolStripMenuItem.Enabled = False
+        EnableToolStripMenuItem1.Enabled = False
         EnableToolStripMenuItem.Enabled = False
         btn_disable.Visible = True
-        StartProcessToolStripMenuItem.Enabled = True
+        DisableToolStripMenuItem1.Enabled = True
         DisableToolStripMenuItem.Enabled = True
         ' As at start, Timer1 takes the keep list and turns tmrCheck on.
         Timer1.Start()
@@ -355,13 +355,11 @@ Public Class Form1
         Me.Visible = False
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
-        ' This item is captioned "Enable" in the designer.
+    Private Sub EnableToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnableToolStripMenuItem1.Click
         enable_()
     End Sub
 
-    Private Sub StartProcessToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartProcessToolStripMenuItem.Click
-        ' This item is captioned "Disable" in the designer.
+    Private Sub DisableToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableToolStripMenuItem1.Click
         disable_()
     End Sub
 
