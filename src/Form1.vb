@@ -159,7 +159,6 @@ Public Class Form1
         ' tmrCheck stays off while the keep list is taken and is turned back on at the end. Timer1
         ' repeats every 500 ms until at least one IE window is found.
         tmrCheck.Enabled = False
-        tmrCheck.Enabled = False
         Dim WindowList() As Integer   'Declaration of an array that 
         GetIEWindowList(WindowList)     'Get the list in all current IE 
         If WindowList IsNot Nothing Then
@@ -236,9 +235,7 @@ Public Class Form1
     ''' every address, because IndexOf returns 0 for an empty string.
     ''' </summary>
     Function compare_items(ByVal find As String, ByVal in_ As String)
-        Dim i As String
-        i = in_
-        i = i.IndexOf(find)
+        Dim i As Integer = in_.IndexOf(find)
         If i >= 0 Then
             compare_items = True
         End If
